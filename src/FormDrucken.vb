@@ -138,7 +138,7 @@ Public Class FormDrucken
                             ' A time prefix is added only when the time of day is not midnight.
                             ' Left(..., 5) turns 14:30:00 into "14:30".
                             If termin.Datum.TimeOfDay.TotalMinutes > 0 Then
-                                message = Left(termin.Datum.TimeOfDay.ToString, 5) + ": " + message
+                                message = Strings.Left(termin.Datum.TimeOfDay.ToString, 5) + ": " + message
                             End If
                             ' The age is the year difference from DatumEnde, shown only when
                             ' positive. Example: DatumEnde in 1980, printed in 2024, gives "(44)".
@@ -182,14 +182,14 @@ Public Class FormDrucken
                     myCells.Height = myHoehe
                     ' Wochentage is indexed by DayOfWeek + 1. A cell is shaded when its
                     ' abbreviation is "So" or when GetFeiertag returns a holiday name.
-                    If Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2) = "So" Or kalender.GetFeiertag(druckDatum.Year, druckDatum.Month, druckDatum.Day) <> "" Then
+                    If Strings.Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2) = "So" Or kalender.GetFeiertag(druckDatum.Year, druckDatum.Month, druckDatum.Day) <> "" Then
                         e.Graphics.FillRectangle(Brushes.MistyRose, myCells)
                     Else
                         e.Graphics.FillRectangle(Brushes.WhiteSmoke, myCells)
                     End If
                     e.Graphics.DrawRectangle(myPen, myCells.X, myCells.Y, myCells.Width, myCells.Height)
                     e.Graphics.DrawString(CStr(druckDatum.Date.Day), New Font("Arial", 8, FontStyle.Bold), Brushes.Black, x + 1.0F, y + 1.0F)
-                    e.Graphics.DrawString(Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2), New Font("Arial", 8), Brushes.Gray, x + 6.0F, y + 1.0F)
+                    e.Graphics.DrawString(Strings.Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2), New Font("Arial", 8), Brushes.Gray, x + 6.0F, y + 1.0F)
                     ' The entry text starts 11 mm in, which leaves room for the day number at +1
                     ' and the weekday at +6.
                     myCells.X = myCells.X + 11.0F
@@ -202,7 +202,7 @@ Public Class FormDrucken
                         If termin.TerminArt <> TerminArtenEnum.termin Then
                             message = termin.Titel
                             If termin.Datum.TimeOfDay.TotalMinutes > 0 Then
-                                message = Left(termin.Datum.TimeOfDay.ToString, 5) + ": " + message
+                                message = Strings.Left(termin.Datum.TimeOfDay.ToString, 5) + ": " + message
                             End If
                             If (termin.TerminArt = TerminArtenEnum.geburtstag Or termin.TerminArt = TerminArtenEnum.jahrestag) And (druckDatum.Year - termin.DatumEnde.Year) > 0 Then
                                 message = message + " (" + CStr((druckDatum.Year - termin.DatumEnde.Year)) + ")"
@@ -226,14 +226,14 @@ Public Class FormDrucken
                         End If
                     Next
                 Else
-                    If Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2) = "So" Or kalender.GetFeiertag(druckDatum.Year, druckDatum.Month, druckDatum.Day) <> "" Then
+                    If Strings.Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2) = "So" Or kalender.GetFeiertag(druckDatum.Year, druckDatum.Month, druckDatum.Day) <> "" Then
                         e.Graphics.FillRectangle(Brushes.MistyRose, myCells)
                     Else
                         e.Graphics.FillRectangle(Brushes.WhiteSmoke, myCells)
                     End If
                     e.Graphics.DrawRectangle(myPen, myCells.X, myCells.Y, myCells.Width, myCells.Height)
                     e.Graphics.DrawString(CStr(druckDatum.Date.Day), New Font("Arial", 8, FontStyle.Bold), Brushes.Black, x + 1.0F, y + 1.0F)
-                    e.Graphics.DrawString(Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2), New Font("Arial", 8), Brushes.Gray, x + 6.0F, y + 1.0F)
+                    e.Graphics.DrawString(Strings.Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2), New Font("Arial", 8), Brushes.Gray, x + 6.0F, y + 1.0F)
                     y += ya
                 End If
                 ' At the end of a month in the left column, the next month starts at the top of
@@ -300,10 +300,10 @@ Public Class FormDrucken
                                 x = 15.0F
                                 e.Graphics.DrawString(druckDatum.Date, New Font("Arial", 10, FontStyle.Bold), Brushes.Black, x, y)
                                 x += 21.0F
-                                e.Graphics.DrawString(Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2), New Font("Arial", 10), Brushes.Gray, x, y)
+                                e.Graphics.DrawString(Strings.Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2), New Font("Arial", 10), Brushes.Gray, x, y)
                                 x += 10.0F
                                 If termin.Datum.TimeOfDay.TotalMinutes > 0 Then
-                                    e.Graphics.DrawString(Left(termin.Datum.TimeOfDay.ToString, 5), New Font("Arial", 10, FontStyle.Bold), Brushes.Black, x, y)
+                                    e.Graphics.DrawString(Strings.Left(termin.Datum.TimeOfDay.ToString, 5), New Font("Arial", 10, FontStyle.Bold), Brushes.Black, x, y)
                                     x += 12.0F
                                 End If
                                 message = termin.Titel
@@ -341,7 +341,7 @@ Public Class FormDrucken
                     If RadioButtonAlleTage.Checked Then
                         e.Graphics.DrawString(druckDatum.Date, New Font("Arial", 10, FontStyle.Bold), Brushes.Black, x, y)
                         x += 21.0F
-                        e.Graphics.DrawString(Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2), New Font("Arial", 10), Brushes.Gray, 36.0F, y)
+                        e.Graphics.DrawString(Strings.Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2), New Font("Arial", 10), Brushes.Gray, 36.0F, y)
                         y += 2.0F + e.Graphics.MeasureString(druckDatum.Date, New Font("Arial", 10), New SizeF(185.0F, 50.0F)).Height
                         If y > 270.0F Then
                             e.HasMorePages = True
