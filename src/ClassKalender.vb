@@ -909,7 +909,7 @@ Public Class ClassKalender
 
 
             ' Der Muttertag kann mit dem Pfingstsonntag kollidieren
-            If purimDatum = osterdatum.AddDays(49) Then purimDatum.AddDays(-7)
+            If purimDatum = osterdatum.AddDays(49) Then purimDatum = purimDatum.AddDays(-7)
 
             prg.Feiertag(purimDatum.Month, purimDatum.Day) = "Muttertag"
             ' Muttertag is named only when its setting is on, and it is always marked

@@ -44,6 +44,7 @@ Public Class FormDrucken
                 druckDatumEnde = druckDatum.AddDays(NumericUpDownSeiteBis.Value)
             End If
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.PrinterSettings.Copies = NumericUpDownSeitenanzahl.Value
             PrintDocument1.DefaultPageSettings.Landscape = False
             PrintDocument1.DefaultPageSettings.Landscape = False
             PrintDocument1.Print()
@@ -102,6 +103,8 @@ Public Class FormDrucken
         ' From here on, all coordinates, sizes and the 275 and 270 page limits are in millimetres.
         ' This includes the 0.2 pen width.
         e.Graphics.PageUnit = GraphicsUnit.Millimeter
+        ' The printer offset from the dialog shifts the whole page right and down.
+        e.Graphics.TranslateTransform(My.Settings.DruckAusgleichX, My.Settings.DruckAusgleichY)
         ' Clearing here forces the resumed day to be loaded again, because a page break leaves
         ' druckDatum on the day that did not fit.
         termine.Clear()

@@ -239,22 +239,22 @@ Public Class FormTerminanzeige
                     End If
                 End If
 
-                ' For types below 3, the weekday is taken for the entry's day and month in the
-                ' current year, not in the year stored in Datum.
+                ' For types below 3, Datum already holds the year the entry falls in, so the
+                ' weekday is taken for that date.
                 If Termin.TerminArt < 3 Then
                     If New DateTime(Termin.Datum.Year, _
                                     Termin.Datum.Month, _
                                     Termin.Datum.Day) < Today Then
                         ' DayOfWeek is 0 for Sunday, so the Wochentage lookup is offset by 1.
                         ' Left(..., 2) keeps the first two characters.
-                        e.Graphics.DrawString(Strings.Left(Wochentage(New DateTime(Today.Year, _
+                        e.Graphics.DrawString(Strings.Left(Wochentage(New DateTime(Termin.Datum.Year, _
                                                   Termin.Datum.Month, _
                                                   Termin.Datum.Day).Date.DayOfWeek + 1), 2), _
                                               My.Settings.FontTermin, _
                                               Brushes.Gray, Position, Hoehe)
                         Position += posW
                     Else
-                        e.Graphics.DrawString(Strings.Left(Wochentage(New DateTime(Today.Year, _
+                        e.Graphics.DrawString(Strings.Left(Wochentage(New DateTime(Termin.Datum.Year, _
                                                   Termin.Datum.Month, _
                                                   Termin.Datum.Day).Date.DayOfWeek + 1), 2), _
                                               My.Settings.FontTermin, _
@@ -282,7 +282,7 @@ Public Class FormTerminanzeige
                     s = Termin.Titel
                 End If
                 If (Termin.TerminArt = 0 Or Termin.TerminArt = 2) And _
-                    Date.Today.Year - Termin.DatumEnde.Year > 0 Then
+                    Termin.Datum.Year - Termin.DatumEnde.Year > 0 Then
                     s &= " (" & Termin.Datum.Year - Termin.DatumEnde.Year & ")"
                 End If
                 ' Text wraps inside a box Me.Width - 115 wide and at most 500 high per block.
