@@ -27,7 +27,14 @@ Public Class FormMain
         End If
         prg.Load(My.Settings.FileAktuell)
         TermineAnzeigen()
-        If My.Settings.TerminAnzeige Then FormTerminanzeige.Show()
+    End Sub
+
+    Private Sub FormMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        If My.Settings.TerminAnzeige Then
+            ' Unter Mono gilt Minimized erst für ein Fenster, das schon steht.
+            BeginInvoke(New MethodInvoker(Sub() Me.WindowState = FormWindowState.Minimized))
+            FormTerminanzeige.Show()
+        End If
     End Sub
 
     Private Sub FormMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -69,6 +69,58 @@ Public Class FensterTests
     End Sub
 
     <Fact>
+    Public Sub Jahr_wechseln_zeichnet_das_neue_Jahr()
+        Dim F = Hauptfenster()
+        Try
+            F.NumericUpDownJahr.Value = 2027
+            Assert.Equal(2027, Einstellungen.Default.Jahr)
+            F.PictureBoxKalender.Refresh()
+            Assert.Equal("Karfreitag", prg.Feiertag(3, 26))
+        Finally
+            F.NumericUpDownJahr.Value = Today.Year
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Terminanzeige_kommt_nach_der_Wiederholungszeit_wieder()
+        Dim F = Hauptfenster()
+        Einstellungen.Default.TerminFensterWiederholung = 5
+        F.ButtonTerminanzeige.PerformClick()
+        Terminanzeige_offen().Close()
+        Assert.True(F.TimerWiederholung.Enabled)
+        Assert.Equal(5 * 60000, F.TimerWiederholung.Interval)
+        GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.TimerWiederholung, {EventArgs.Empty})
+        Assert.False(F.TimerWiederholung.Enabled)
+        Dim Anzeige = Terminanzeige_offen()
+        Assert.NotNull(Anzeige)
+        Einstellungen.Default.TerminFensterWiederholung = 0
+        Anzeige.Close()
+    End Sub
+
+    Private Shared Function Benutzerdatei() As String
+        Einstellungen.Default.Save()
+        Return Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories) _
+            .Where(Function(D) D.Contains("SFGeburtstagstermine.Tests")).OrderBy(Function(D) File.GetLastWriteTime(D)).Last()
+    End Function
+
+    <Fact>
+    Public Sub Optionen_schreiben_die_Transparenz_und_Einstellungen_ueberstehen_einen_Neustart()
+        'Ohne user.config kommen alle Werte aus den Vorgaben.
+        File.Delete(Benutzerdatei())
+        Einstellungen.Default.Reload()
+        Using Optionen As New FormOptionen
+            Optionen.Show()
+            Optionen.NumericUpDownTransparenz.Value = 50
+            Optionen.OK_Button.PerformClick()
+        End Using
+        Assert.Equal(0.5, Einstellungen.Default.TransparenzTermin)
+        'Was ein Neustart liest, steht in der user.config.
+        Dim Inhalt As String = File.ReadAllText(Benutzerdatei()).Replace(vbCr, "").Replace(vbLf, "").Replace(" ", "")
+        Assert.Contains("<settingname=""TransparenzTermin""serializeAs=""String""><value>0.5</value>", Inhalt)
+        Assert.Contains("<settingname=""Terminvorlauf""serializeAs=""String""><value>" & Einstellungen.Default.Terminvorlauf & "</value>", Inhalt)
+    End Sub
+
+    <Fact>
     Public Sub Erinnerung_kommt_zur_Vorzeit_und_nur_einmal()
         Dim F = Hauptfenster()
         Einstellungen.Default.TerminErinnerungVorzeit = 15

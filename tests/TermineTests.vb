@@ -78,6 +78,7 @@ Public Class TermineTests
         Assert.Equal(T.DatumEnde, G.DatumEnde)
         Assert.Equal(TerminArtenEnum.jahrestag, G.TerminArt)
         Assert.Equal(4, G.Wiederholung)
+        Directory.Delete(Path.GetDirectoryName(Datei), True)
     End Sub
 
     <Fact>

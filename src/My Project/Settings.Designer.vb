@@ -12,6 +12,15 @@ Namespace My
             End Get
         End Property
 
+        'Mono schreibt nur geänderte Werte richtig in die user.config: vor dem Speichern gilt jeder
+        'gelesene Wert als geändert.
+        Public Overrides Sub Save()
+            For Each Wert As Global.System.Configuration.SettingsPropertyValue In PropertyValues
+                Wert.PropertyValue = Wert.PropertyValue
+            Next
+            MyBase.Save()
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("2026")> _
         Public Property Jahr() As Integer
             Get
