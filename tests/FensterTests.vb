@@ -53,6 +53,24 @@ Public Class FensterTests
     End Sub
 
     <Fact>
+    Public Sub Start_liest_die_Standarddatei_und_Schliessen_schreibt_sie()
+        Dim Datei As String = Einstellungen.Default.Filename
+        prg.Termine.Add(New ClassTermin With {.Titel = "Anna", .TerminArt = TerminArtenEnum.geburtstag, .Datum = New Date(1990, 1, 3)})
+        prg.Save(Datei)
+        prg.Termine.Clear()
+        Using F As New FormMain
+            F.Show()
+            Assert.Equal(Datei, Einstellungen.Default.FileAktuell)
+            Assert.Equal("Anna", prg.Termine.Single().Titel)
+            prg.Termine.Add(New ClassTermin With {.Titel = "Arzt", .TerminArt = TerminArtenEnum.termin, .Datum = Today})
+            F.Close()
+        End Using
+        prg.Load(Datei)
+        Assert.Equal({"Anna", "Arzt"}, prg.Termine.Select(Function(T) T.Titel).ToArray())
+        Directory.Delete(Path.GetDirectoryName(Datei), True)
+    End Sub
+
+    <Fact>
     Public Sub Kalender_fuellt_Tage_nach_Art_und_den_gewaehlten_orange()
         Dim F = Hauptfenster()
         prg.Termine.Add(New ClassTermin With {.TerminArt = TerminArtenEnum.namenstag, .Datum = New Date(1990, 2, 10)})
