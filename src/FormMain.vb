@@ -18,7 +18,6 @@ Public Class FormMain
     End Sub
 
     Private Sub FormMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        My.Settings.Jahr = Today.Year
         NumericUpDownJahr.Value = Today.Year
         My.Settings.FileAktuell = My.Settings.Filename
         If My.Settings.FileAktuell = "" Then
