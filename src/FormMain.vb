@@ -37,7 +37,6 @@ Public Class FormMain
     End Sub
 
     Private Sub FormMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        My.Settings.Save()
         prg.Save(My.Settings.FileAktuell)
     End Sub
 

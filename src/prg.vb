@@ -16,6 +16,7 @@ Public Module prg
     Public vorschau As Boolean
     Public drucken As Boolean
     Public Wochentage() As String = {"", "Sonntag", "Montag", "Dienstag", "Mittwoch", "Donnerstag", "Freitag", "Samstag"}
+    Private Serializer As New XmlSerializer(GetType(List(Of ClassTermin)))
     Public kalender As New ClassKalender With {.Transparenz = 255, .RahmenStärke = 1, .FarbeRahmen = Color.Gray,
         .FarbeBox1 = Color.White, .FarbeBox2 = Color.WhiteSmoke, .FarbeBoxTermin = Color.LightSkyBlue}
 
@@ -68,8 +69,9 @@ Public Module prg
     ''' </summary>
     Public Function IsTermin(ByVal jahr As Integer, ByVal monat As Integer, ByVal tag As Integer) As Boolean
         Dim Anzahl As Integer = 0
+        Dim Datum As New Date(jahr, monat, tag)
         For Each T As ClassTermin In Termine
-            If FälltAuf(T, New Date(jahr, monat, tag)) Then
+            If FälltAuf(T, Datum) Then
                 Anzahl += 1
                 Select Case T.TerminArt
                     Case TerminArtenEnum.geburtstag : TerminFarbe = My.Settings.FarbeGeburtstag
@@ -87,7 +89,6 @@ Public Module prg
     Public Sub Save(ByVal Datei As String)
         Directory.CreateDirectory(Path.GetDirectoryName(Path.GetFullPath(Datei)))
         Using Stream As New FileStream(Datei, FileMode.Create)
-            Dim Serializer As New XmlSerializer(GetType(List(Of ClassTermin)))
             Serializer.Serialize(Stream, Termine)
         End Using
     End Sub
@@ -99,7 +100,6 @@ Public Module prg
         Termine.Clear()
         If Not File.Exists(Datei) Then Exit Sub
         Using Stream As New FileStream(Datei, FileMode.Open, FileAccess.Read)
-            Dim Serializer As New XmlSerializer(GetType(List(Of ClassTermin)))
             Termine.AddRange(CType(Serializer.Deserialize(Stream), List(Of ClassTermin)))
         End Using
     End Sub
