@@ -72,7 +72,10 @@ Public Class FormDrucken
         PrintPreviewDialog1.Document = PrintDocument1
         PrintDocument1.DefaultPageSettings.Landscape = False
         druckAnzahl = 0
+        ' Unter Mono lässt die Vorschau ihren eigenen PrintController am Dokument zurück.
+        Dim controller As PrintController = PrintDocument1.PrintController
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = controller
     End Sub
 
     ''' <summary>

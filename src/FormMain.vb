@@ -15,6 +15,8 @@ Public Class FormMain
             Me.WindowState = FormWindowState.Minimized
             Me.ShowInTaskbar = False
         End If
+        ' Unter Mono hält ein sichtbares Symbol im Infobereich das Programm beim Beenden fest.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() NotifyIcon1.Dispose()
     End Sub
 
     Private Sub FormMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
