@@ -51,11 +51,7 @@ Public Class FormMain
         Next
     End Sub
 
-    Private Sub PictureBoxKalender_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBoxKalender.Resize
-        PictureBoxKalender.Invalidate()
-    End Sub
-
-    Private Sub NumericUpDownJahr_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDownJahr.ValueChanged
+    Private Sub PictureBoxKalender_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBoxKalender.Resize, NumericUpDownJahr.ValueChanged
         PictureBoxKalender.Invalidate()
     End Sub
 
