@@ -693,11 +693,14 @@ Public Class ClassKalender
                 NachbarschaftFarbe = Not NachbarschaftFarbe
             End If
             Tag = Tag + 1
-            If Tag > 31 Then Exit Sub
+            If Tag > 31 Then Exit Do
             ' The loop runs at least once and stops after the last day of the month, e.g. after
             ' day 29 for February in a leap year. The 31 check only bounds it further.
-            If Tag > Date.DaysInMonth(Jahr, Monat) Then Exit Sub
+            If Tag > Date.DaysInMonth(Jahr, Monat) Then Exit Do
         Loop
+        boxFont.Dispose()
+        dayFont.Dispose()
+        sf.Dispose()
 
     End Sub
 
@@ -833,9 +836,12 @@ Public Class ClassKalender
                 NachbarschaftFarbe = Not NachbarschaftFarbe
             End If
             Tag = Tag + 1
-            If Tag > 31 Then Exit Sub
-            If Tag > Date.DaysInMonth(Jahr, Monat) Then Exit Sub
+            If Tag > 31 Then Exit Do
+            If Tag > Date.DaysInMonth(Jahr, Monat) Then Exit Do
         Loop
+        boxFont.Dispose()
+        dayFont.Dispose()
+        sf.Dispose()
 
     End Sub
 

@@ -232,6 +232,18 @@ Public Class FormDrucken
                         End If
                     Next
                 Else
+                    ' A day without entries breaks to the right column or a new page like any other.
+                    If y + ya > 275.0F Then
+                        If x < 30.0F Then
+                            x = 120.0F
+                            y = 15.0F
+                            myCells.X = x
+                            myCells.Y = y
+                        Else
+                            e.HasMorePages = True
+                            Exit Do
+                        End If
+                    End If
                     If Strings.Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2) = "So" Or kalender.GetFeiertag(druckDatum.Year, druckDatum.Month, druckDatum.Day) <> "" Then
                         e.Graphics.FillRectangle(Brushes.MistyRose, myCells)
                     Else
@@ -279,18 +291,20 @@ Public Class FormDrucken
                     termine = prg.GetTermin(druckDatum.Year, druckDatum.Month, druckDatum.Day, 1, False)
                 End If
                 If termine.Count > 0 Then
+                    ' Text is measured as it is drawn: 10 pt, in boxes 142 mm wide, which end at
+                    ' 200 mm even when a time moves them to 58 mm.
                     Dim myHoehe As Single = 0.0F
                     For Each termin In termine
                         If termin.TerminArt <> TerminArtenEnum.termin Then
-                            myHoehe += e.Graphics.MeasureString(termin.Titel, New Font("Arial", 8), New SizeF(185.0F, 50.0F)).Height
+                            myHoehe += e.Graphics.MeasureString(termin.Titel, New Font("Times New Roman", 10), New SizeF(142.0F, 50.0F)).Height
                             If termin.Text <> "" Then
-                                myHoehe += e.Graphics.MeasureString(termin.Text, New Font("Times New Roman", 8), New SizeF(185.0F, 50.0F)).Height
+                                myHoehe += e.Graphics.MeasureString(termin.Text, New Font("Times New Roman", 10), New SizeF(142.0F, 50.0F)).Height
                             End If
                             If termin.Mail <> "" Then
-                                myHoehe += e.Graphics.MeasureString("W", New Font("Times New Roman", 8), New SizeF(185.0F, 50.0F)).Height
+                                myHoehe += e.Graphics.MeasureString("W", New Font("Times New Roman", 10), New SizeF(142.0F, 50.0F)).Height
                             End If
                             If termin.Telefon <> "" Then
-                                myHoehe += e.Graphics.MeasureString("W", New Font("Times New Roman", 8), New SizeF(185.0F, 50.0F)).Height
+                                myHoehe += e.Graphics.MeasureString("W", New Font("Times New Roman", 10), New SizeF(142.0F, 50.0F)).Height
                             End If
                             myHoehe += 2.0F
                         End If
@@ -316,11 +330,11 @@ Public Class FormDrucken
                                 If (termin.TerminArt = TerminArtenEnum.geburtstag Or termin.TerminArt = TerminArtenEnum.jahrestag) And (druckDatum.Year - termin.DatumEnde.Year) > 0 Then
                                     message = message + " (" + CStr((druckDatum.Year - termin.DatumEnde.Year)) + ")"
                                 End If
-                                e.Graphics.DrawString(message, New Font("Times New Roman", 10), Brushes.Black, New RectangleF(x, y, 185.0F, 50.0F))
-                                y += e.Graphics.MeasureString(message, New Font("Times New Roman", 10), New SizeF(185.0F, 50.0F)).Height
+                                e.Graphics.DrawString(message, New Font("Times New Roman", 10), Brushes.Black, New RectangleF(x, y, 142.0F, 50.0F))
+                                y += e.Graphics.MeasureString(message, New Font("Times New Roman", 10), New SizeF(142.0F, 50.0F)).Height
                                 If termin.Text <> "" Then
-                                    e.Graphics.DrawString(termin.Text, New Font("Times New Roman", 10), Brushes.Black, New RectangleF(x, y, 185.0F, 50.0F))
-                                    y += e.Graphics.MeasureString(termin.Text, New Font("Times New Roman", 10), New SizeF(185.0F, 50.0F)).Height
+                                    e.Graphics.DrawString(termin.Text, New Font("Times New Roman", 10), Brushes.Black, New RectangleF(x, y, 142.0F, 50.0F))
+                                    y += e.Graphics.MeasureString(termin.Text, New Font("Times New Roman", 10), New SizeF(142.0F, 50.0F)).Height
                                 End If
                                 If termin.Mail <> "" Or termin.Telefon <> "" Then
                                     message = ""
@@ -333,8 +347,8 @@ Public Class FormDrucken
                                         message = message + "Telefon: " + termin.Telefon
                                     End If
 
-                                    e.Graphics.DrawString(message, New Font("Times New Roman", 10), Brushes.Black, New RectangleF(x, y, 185.0F, 50.0F))
-                                    y += e.Graphics.MeasureString(message, New Font("Times New Roman", 10), New SizeF(185.0F, 50.0F)).Height
+                                    e.Graphics.DrawString(message, New Font("Times New Roman", 10), Brushes.Black, New RectangleF(x, y, 142.0F, 50.0F))
+                                    y += e.Graphics.MeasureString(message, New Font("Times New Roman", 10), New SizeF(142.0F, 50.0F)).Height
                                 End If
                                 y += 2.0F
                             End If
@@ -350,6 +364,11 @@ Public Class FormDrucken
                         e.Graphics.DrawString(Strings.Left(Wochentage(druckDatum.Date.DayOfWeek + 1), 2), New Font("Arial", 10), Brushes.Gray, 36.0F, y)
                         y += 2.0F + e.Graphics.MeasureString(druckDatum.Date, New Font("Arial", 10), New SizeF(185.0F, 50.0F)).Height
                         If y > 270.0F Then
+                            ' The day is drawn already, so the next page opens on the day after it.
+                            druckDatum = druckDatum.AddDays(1)
+                            If druckDatum > druckDatumEnde Then
+                                Exit Do
+                            End If
                             e.HasMorePages = True
                             Exit Do
                         End If
@@ -365,6 +384,7 @@ Public Class FormDrucken
                 End If
             Loop
         End If
+        myPen.Dispose()
     End Sub
 
     ''' <summary>

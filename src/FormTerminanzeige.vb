@@ -108,6 +108,7 @@ Public Class FormTerminanzeige
             gesHoehe += 2
             index(count) = gesHoehe
         Next
+        grafik.Dispose()
         ' The minimum of 30 leaves room for the "Keine Termine" line when the list is empty.
         Me.PictureBoxTermine.Height = Math.Max(30, gesHoehe)
 

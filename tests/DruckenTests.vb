@@ -45,6 +45,48 @@ Public Class DruckenTests
     End Sub
 
     <Fact>
+    Public Sub Kalender_führt_auch_Tage_ohne_Einträge_nicht_über_den_Seitenrand()
+        For Tag As Integer = 2 To 9
+            prg.Termine.Add(New ClassTermin With {.Titel = "Eintrag", .TerminArt = TerminArtenEnum.namenstag, .Datum = New Date(2000, 3, Tag)})
+        Next
+        Dim Seite As Bitmap = Seiten(True, New Date(2026, 3, 31))(0)
+        Dim Unten As Integer = 0
+        For y As Integer = 0 To Seite.Height - 1
+            For x As Integer = 0 To Seite.Width / 2
+                If Seite.GetPixel(x, y).GetBrightness() < 0.5 Then Unten = y
+            Next
+        Next
+        Assert.InRange(Unten, 0, 277 * Seite.Height / 297)
+    End Sub
+
+    <Fact>
+    Public Sub Liste_aller_Tage_druckt_jeden_Tag_einmal()
+        prg.Termine.Clear()
+        Einstellungen.Default.DruckenKalender = False
+        Dim Zeilen As Integer = 0
+        Using Drucken As New FormDrucken
+            Drucken.RadioButtonAlleTage.Checked = True
+            Dim Vorschau As New PreviewPrintController
+            Drucken.druckDatum = New Date(2026, 3, 1)
+            Drucken.druckDatumEnde = New Date(2026, 4, 30)
+            Drucken.PrintDocument1.PrintController = Vorschau
+            Drucken.PrintDocument1.Print()
+            For Each Seite As Bitmap In Vorschau.GetPreviewPageInfo().Select(Function(S) S.Image)
+                Dim Vorher As Boolean = False
+                For y As Integer = 0 To Seite.Height - 1
+                    Dim Tinte As Boolean = False
+                    For x As Integer = 0 To Seite.Width / 2
+                        If Seite.GetPixel(x, y).GetBrightness() < 0.5 Then Tinte = True
+                    Next
+                    If Tinte And Not Vorher Then Zeilen += 1
+                    Vorher = Tinte
+                Next
+            Next
+        End Using
+        Assert.Equal(61, Zeilen)
+    End Sub
+
+    <Fact>
     Public Sub Druckerausgleich_verschiebt_die_Seite_nach_rechts_und_unten()
         Dim Ohne As Point = Anfang(Seiten(False, New Date(2026, 3, 31))(0))
         Einstellungen.Default.DruckAusgleichX = 10
