@@ -12,9 +12,10 @@ Public Class DruckenTests
         Einstellungen.Default.DruckAusgleichY = 0
     End Sub
 
-    Private Shared Function Seiten(ByVal Kalender As Boolean, ByVal Ende As Date) As Bitmap()
+    Private Shared Function Seiten(ByVal Kalender As Boolean, ByVal Ende As Date, Optional ByVal AlleTage As Boolean = False) As Bitmap()
         Einstellungen.Default.DruckenKalender = Kalender
         Using Drucken As New FormDrucken
+            Drucken.RadioButtonAlleTage.Checked = AlleTage
             Dim Vorschau As New PreviewPrintController
             Drucken.druckDatum = New Date(2026, 3, 1)
             Drucken.druckDatumEnde = Ende
@@ -62,27 +63,18 @@ Public Class DruckenTests
     <Fact>
     Public Sub Liste_aller_Tage_druckt_jeden_Tag_einmal()
         prg.Termine.Clear()
-        Einstellungen.Default.DruckenKalender = False
         Dim Zeilen As Integer = 0
-        Using Drucken As New FormDrucken
-            Drucken.RadioButtonAlleTage.Checked = True
-            Dim Vorschau As New PreviewPrintController
-            Drucken.druckDatum = New Date(2026, 3, 1)
-            Drucken.druckDatumEnde = New Date(2026, 4, 30)
-            Drucken.PrintDocument1.PrintController = Vorschau
-            Drucken.PrintDocument1.Print()
-            For Each Seite As Bitmap In Vorschau.GetPreviewPageInfo().Select(Function(S) S.Image)
-                Dim Vorher As Boolean = False
-                For y As Integer = 0 To Seite.Height - 1
-                    Dim Tinte As Boolean = False
-                    For x As Integer = 0 To Seite.Width / 2
-                        If Seite.GetPixel(x, y).GetBrightness() < 0.5 Then Tinte = True
-                    Next
-                    If Tinte And Not Vorher Then Zeilen += 1
-                    Vorher = Tinte
+        For Each Seite As Bitmap In Seiten(False, New Date(2026, 4, 30), True)
+            Dim Vorher As Boolean = False
+            For y As Integer = 0 To Seite.Height - 1
+                Dim Tinte As Boolean = False
+                For x As Integer = 0 To Seite.Width / 2
+                    If Seite.GetPixel(x, y).GetBrightness() < 0.5 Then Tinte = True
                 Next
+                If Tinte And Not Vorher Then Zeilen += 1
+                Vorher = Tinte
             Next
-        End Using
+        Next
         Assert.Equal(61, Zeilen)
     End Sub
 
