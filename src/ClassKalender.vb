@@ -1,100 +1,97 @@
 Imports System.Drawing.Drawing2D
 
 Public Class ClassKalender
-    Dim i1 As Single
-    Dim i2 As Single
-    Dim i3 As Single
-    Dim i4 As Single
-    Dim i5 As Single
-    Dim i6 As Single
-    Dim i7 As Single
-    Dim i8 As Single
-    Dim i9 As Single
-    Dim i10 As Single
-    Dim b1 As Boolean
-    Dim b2 As Boolean
-    Dim b3 As Boolean
-    Dim b4 As Boolean
-    Dim b5 As Boolean
-    Dim b6 As Boolean
-    Dim b7 As Boolean
-    Dim f1 As Font
-    Dim f2 As Font
-    Dim f3 As Font
-    Dim f4 As Font
-    Dim f5 As Font
-    Dim f6 As Font
-    Dim f7 As Font
-    Dim f8 As Font
-    Dim f9 As Font
-    Dim c1 As Color
-    Dim c2 As Color
-    Dim c3 As Color
-    Dim c4 As Color
-    Dim c5 As Color
-    Dim c6 As Color
-    Dim c7 As Color
-    Dim c8 As Color
-    Dim c9 As Color
-    Dim c10 As Color
-    Dim c11 As Color
-    Dim c12 As Color
-    Dim c13 As Color
-    Dim c14 As Color
-    Dim c15 As Color
-    Dim c16 As Color
-    Dim c17 As Color
-    Dim c18 As Color
-    Dim c19 As Color
-    Dim c20 As Color
+    Dim _BildRand As Single
+    Dim _RahmenStärke As Single
+    Dim _BildRahmenStärke As Single
+    Dim _BildSchattenStärke As Single
+    Dim _SchattenStärke As Single
+    Dim _Transparenz As Single
+    Dim _Spalten As Single
+    Dim _Höhe As Single
+    Dim _Breite As Single
+    Dim _Seitenanzahl As Single
+    Dim _PaintTerminText As Boolean
+    Dim _PaintMonat As Boolean
+    Dim _PaintWochentagOben As Boolean
+    Dim _Querformat As Boolean
+    Dim _FontTitel As Font
+    Dim _FontMonat As Font
+    Dim _FontDatumZahl As Font
+    Dim _FontDatumWochentag As Font
+    Dim _FontFeiertag As Font
+    Dim _FontTermin As Font
+    Dim _FontBildUnterschrift As Font
+    Dim _FontFußzeile As Font
+    Dim _FontWochennummer As Font
+    Dim _FarbeTitel As Color
+    Dim _FarbeMonat As Color
+    Dim _FarbeDatum As Color
+    Dim _FarbeDatumSo As Color
+    Dim _FarbeFeiertag As Color
+    Dim _FarbeTermin As Color
+    Dim _FarbeBildUnterschrift As Color
+    Dim _FarbeFußzeile As Color
+    Dim _BildFarbeRahmen As Color
+    Dim _BildFarbeSchatten As Color
+    Dim _FarbeRahmen As Color
+    Dim _FarbeSchatten As Color
+    Dim _FarbeBox1 As Color
+    Dim _FarbeBox2 As Color
+    Dim _FarbeBoxSonntag As Color
+    Dim _FarbeBoxTermin As Color
+    Dim _FarbeWochentag As Color
+    Dim _FarbeBoxSa As Color
+    Dim _FarbeDatumSa As Color
+    Dim _FarbeWochennummer As Color
 #Region "Eigenschaften"
     'Bild-Rand: unbedruckter Rand des Bildes
     Property BildRand As Single
         Get
-            Return i1
+            Return _BildRand
         End Get
         Set(ByVal value As Single)
-            i1 = value
+            _BildRand = value
         End Set
     End Property
 
     'rahmenstärke: Breite in Punkt zB die Breite des Rahmens beim Zeichnen der Boxen 
     Property RahmenStärke As Single
         Get
-            Return i2
+            Return _RahmenStärke
         End Get
         Set(ByVal value As Single)
-            i2 = value
+            _RahmenStärke = value
         End Set
     End Property
 
     'bildRahmenstärke : zeichnet der Rahmen um das Bild (Rechteck)
     Property BildRahmenStärke As Single
         Get
-            Return i3
+            Return _BildRahmenStärke
         End Get
         Set(ByVal value As Single)
-            i3 = value
+            _BildRahmenStärke = value
         End Set
     End Property
 
     'Schattenstärke : zeichnet einen Schatten neben das Bild 
     Property BildSchattenStärke As Single
         Get
-            Return i4
+            Return _BildSchattenStärke
         End Get
         Set(ByVal value As Single)
-            i4 = value
+            _BildSchattenStärke = value
         End Set
     End Property
 
     'Schattenstärke : der Kalender wird auf einen "Hintergrund" gedruckt, der dunkel ist
     Property SchattenStärke As Single
         Get
-            Return i5
+            Return _SchattenStärke
         End Get
         Set(ByVal value As Single)
-            i5 = value
+            _SchattenStärke = value
         End Set
     End Property
 
@@ -102,54 +99,54 @@ Public Class ClassKalender
     'Transparenz: mit welcher Transparenz werden die Felder/Boxen gezeichnet
     Property Transparenz As Single
         Get
-            Return i6
+            Return _Transparenz
         End Get
         Set(ByVal value As Single)
             ' No range check here. Values outside 0–255 make Color.FromArgb throw when a box is
             ' drawn.
-            i6 = value
+            _Transparenz = value
         End Set
     End Property
 
     'Spalten: Anzahl der Tage eine Woche
     Property Spalten As Single
         Get
-            Return i7
+            Return _Spalten
         End Get
         Set(ByVal value As Single)
             ' paintKalender and printKalender overwrite Spalten with 7 before using it, so a value
             ' set here does not change the drawn layout.
-            i7 = value
+            _Spalten = value
         End Set
     End Property
 
     'Höhe: Höhe des zu bedruckenden Bereichs
     Property Höhe As Single
         Get
-            Return i8
+            Return _Höhe
         End Get
         Set(ByVal value As Single)
-            i8 = value
+            _Höhe = value
         End Set
     End Property
 
     'Breite: Breite des zu bedruckenden Bereichs
     Property Breite As Single
         Get
-            Return i9
+            Return _Breite
         End Get
         Set(ByVal value As Single)
-            i9 = value
+            _Breite = value
         End Set
     End Property
 
     'Seitenanzahl: Anzahl der Seiten
     Property Seitenanzahl As Single
         Get
-            Return i10
+            Return _Seitenanzahl
         End Get
         Set(ByVal value As Single)
-            i10 = value
+            _Seitenanzahl = value
         End Set
     End Property
 
@@ -158,10 +155,10 @@ Public Class ClassKalender
     'boolean
     Property PaintTerminText As Boolean
         Get
-            Return b1
+            Return _PaintTerminText
         End Get
         Set(ByVal value As Boolean)
-            b1 = value
+            _PaintTerminText = value
         End Set
     End Property
 
@@ -170,19 +167,19 @@ Public Class ClassKalender
     '(überlagert ggfs. 1 Box)
     Property PaintMonat As Boolean
         Get
-            Return b2
+            Return _PaintMonat
         End Get
         Set(ByVal value As Boolean)
-            b2 = value
+            _PaintMonat = value
         End Set
     End Property
 
     Property PaintWochentagOben As Boolean
         Get
-            Return b3
+            Return _PaintWochentagOben
         End Get
         Set(ByVal value As Boolean)
-            b3 = value
+            _PaintWochentagOben = value
         End Set
     End Property
 
@@ -190,10 +187,10 @@ Public Class ClassKalender
     'boolean
     Property Querformat As Boolean
         Get
-            Return b4
+            Return _Querformat
         End Get
         Set(ByVal value As Boolean)
-            b4 = value
+            _Querformat = value
         End Set
     End Property
 
@@ -204,10 +201,10 @@ Public Class ClassKalender
     'Font
     Property FontTitel As Font
         Get
-            Return f1
+            Return _FontTitel
         End Get
         Set(ByVal value As Font)
-            f1 = value
+            _FontTitel = value
         End Set
     End Property
 
@@ -215,10 +212,10 @@ Public Class ClassKalender
     'Font
     Property FontMonat As Font
         Get
-            Return f2
+            Return _FontMonat
         End Get
         Set(ByVal value As Font)
-            f2 = value
+            _FontMonat = value
         End Set
     End Property
 
@@ -226,10 +223,10 @@ Public Class ClassKalender
     'Font
     Property FontDatumZahl As Font
         Get
-            Return f3
+            Return _FontDatumZahl
         End Get
         Set(ByVal value As Font)
-            f3 = value
+            _FontDatumZahl = value
         End Set
     End Property
 
@@ -237,10 +234,10 @@ Public Class ClassKalender
     'Font
     Property FontDatumWochentag As Font
         Get
-            Return f4
+            Return _FontDatumWochentag
         End Get
         Set(ByVal value As Font)
-            f4 = value
+            _FontDatumWochentag = value
         End Set
     End Property
 
@@ -249,10 +246,10 @@ Public Class ClassKalender
     'Font
     Property FontFeiertag As Font
         Get
-            Return f5
+            Return _FontFeiertag
         End Get
         Set(ByVal value As Font)
-            f5 = value
+            _FontFeiertag = value
         End Set
     End Property
 
@@ -261,10 +258,10 @@ Public Class ClassKalender
     'Font
     Property FontTermin As Font
         Get
-            Return f6
+            Return _FontTermin
         End Get
         Set(ByVal value As Font)
-            f6 = value
+            _FontTermin = value
         End Set
     End Property
 
@@ -272,10 +269,10 @@ Public Class ClassKalender
     'Font
     Property FontBildUnterschrift As Font
         Get
-            Return f7
+            Return _FontBildUnterschrift
         End Get
         Set(ByVal value As Font)
-            f7 = value
+            _FontBildUnterschrift = value
         End Set
     End Property
 
@@ -283,10 +280,10 @@ Public Class ClassKalender
     'Font
     Property FontFußzeile As Font
         Get
-            Return f8
+            Return _FontFußzeile
         End Get
         Set(ByVal value As Font)
-            f8 = value
+            _FontFußzeile = value
         End Set
     End Property
 
@@ -294,10 +291,10 @@ Public Class ClassKalender
     'Font
     Property FontWochennummer As Font
         Get
-            Return f9
+            Return _FontWochennummer
         End Get
         Set(ByVal value As Font)
-            f9 = value
+            _FontWochennummer = value
         End Set
     End Property
 
@@ -306,10 +303,10 @@ Public Class ClassKalender
     'Color
     Property FarbeTitel As Color
         Get
-            Return c1
+            Return _FarbeTitel
         End Get
         Set(ByVal value As Color)
-            c1 = value
+            _FarbeTitel = value
         End Set
     End Property
 
@@ -317,10 +314,10 @@ Public Class ClassKalender
     'Color
     Property FarbeMonat As Color
         Get
-            Return c2
+            Return _FarbeMonat
         End Get
         Set(ByVal value As Color)
-            c2 = value
+            _FarbeMonat = value
         End Set
     End Property
 
@@ -328,10 +325,10 @@ Public Class ClassKalender
     'Color
     Property FarbeDatum As Color
         Get
-            Return c3
+            Return _FarbeDatum
         End Get
         Set(ByVal value As Color)
-            c3 = value
+            _FarbeDatum = value
         End Set
     End Property
 
@@ -339,10 +336,10 @@ Public Class ClassKalender
     'Color
     Property FarbeDatumSo As Color
         Get
-            Return c4
+            Return _FarbeDatumSo
         End Get
         Set(ByVal value As Color)
-            c4 = value
+            _FarbeDatumSo = value
         End Set
     End Property
 
@@ -350,10 +347,10 @@ Public Class ClassKalender
     'Color
     Property FarbeFeiertag As Color
         Get
-            Return c5
+            Return _FarbeFeiertag
         End Get
         Set(ByVal value As Color)
-            c5 = value
+            _FarbeFeiertag = value
         End Set
     End Property
 
@@ -361,10 +358,10 @@ Public Class ClassKalender
     'Color
     Property FarbeTermin As Color
         Get
-            Return c6
+            Return _FarbeTermin
         End Get
         Set(ByVal value As Color)
-            c6 = value
+            _FarbeTermin = value
         End Set
     End Property
 
@@ -372,10 +369,10 @@ Public Class ClassKalender
     'Color
     Property FarbeBildUnterschrift As Color
         Get
-            Return c7
+            Return _FarbeBildUnterschrift
         End Get
         Set(ByVal value As Color)
-            c7 = value
+            _FarbeBildUnterschrift = value
         End Set
     End Property
 
@@ -383,10 +380,10 @@ Public Class ClassKalender
     'Color
     Property FarbeFußzeile As Color
         Get
-            Return c8
+            Return _FarbeFußzeile
         End Get
         Set(ByVal value As Color)
-            c8 = value
+            _FarbeFußzeile = value
         End Set
     End Property
 
@@ -394,10 +391,10 @@ Public Class ClassKalender
     'Color
     Property BildFarbeRahmen As Color
         Get
-            Return c9
+            Return _BildFarbeRahmen
         End Get
         Set(ByVal value As Color)
-            c9 = value
+            _BildFarbeRahmen = value
         End Set
     End Property
 
@@ -405,10 +402,10 @@ Public Class ClassKalender
     'Color
     Property BildFarbeSchatten As Color
         Get
-            Return c10
+            Return _BildFarbeSchatten
         End Get
         Set(ByVal value As Color)
-            c10 = value
+            _BildFarbeSchatten = value
         End Set
     End Property
 
@@ -416,10 +413,10 @@ Public Class ClassKalender
     'Color
     Property FarbeRahmen As Color
         Get
-            Return c11
+            Return _FarbeRahmen
         End Get
         Set(ByVal value As Color)
-            c11 = value
+            _FarbeRahmen = value
         End Set
     End Property
 
@@ -427,10 +424,10 @@ Public Class ClassKalender
     'Color
     Property FarbeSchatten As Color
         Get
-            Return c12
+            Return _FarbeSchatten
         End Get
         Set(ByVal value As Color)
-            c12 = value
+            _FarbeSchatten = value
         End Set
     End Property
 
@@ -438,10 +435,10 @@ Public Class ClassKalender
     'Color
     Property FarbeBox1 As Color
         Get
-            Return c13
+            Return _FarbeBox1
         End Get
         Set(ByVal value As Color)
-            c13 = value
+            _FarbeBox1 = value
         End Set
     End Property
 
@@ -449,10 +446,10 @@ Public Class ClassKalender
     'Color
     Property FarbeBox2 As Color
         Get
-            Return c14
+            Return _FarbeBox2
         End Get
         Set(ByVal value As Color)
-            c14 = value
+            _FarbeBox2 = value
         End Set
     End Property
 
@@ -460,10 +457,10 @@ Public Class ClassKalender
     'Color
     Property FarbeBoxSonntag As Color
         Get
-            Return c15
+            Return _FarbeBoxSonntag
         End Get
         Set(ByVal value As Color)
-            c15 = value
+            _FarbeBoxSonntag = value
         End Set
     End Property
 
@@ -471,10 +468,10 @@ Public Class ClassKalender
     'Color
     Property FarbeBoxTermin As Color
         Get
-            Return c16
+            Return _FarbeBoxTermin
         End Get
         Set(ByVal value As Color)
-            c16 = value
+            _FarbeBoxTermin = value
         End Set
     End Property
 
@@ -482,10 +479,10 @@ Public Class ClassKalender
     'Color
     Property FarbeWochentag As Color
         Get
-            Return c17
+            Return _FarbeWochentag
         End Get
         Set(ByVal value As Color)
-            c17 = value
+            _FarbeWochentag = value
         End Set
     End Property
 
@@ -493,10 +490,10 @@ Public Class ClassKalender
     'Color
     Property FarbeBoxSa As Color
         Get
-            Return c18
+            Return _FarbeBoxSa
         End Get
         Set(ByVal value As Color)
-            c18 = value
+            _FarbeBoxSa = value
         End Set
     End Property
 
@@ -504,10 +501,10 @@ Public Class ClassKalender
     'Color
     Property FarbeDatumSa As Color
         Get
-            Return c19
+            Return _FarbeDatumSa
         End Get
         Set(ByVal value As Color)
-            c19 = value
+            _FarbeDatumSa = value
         End Set
     End Property
 
@@ -515,10 +512,10 @@ Public Class ClassKalender
     'Color
     Property FarbeWochennummer As Color
         Get
-            Return c20
+            Return _FarbeWochennummer
         End Get
         Set(ByVal value As Color)
-            c20 = value
+            _FarbeWochennummer = value
         End Set
     End Property
 
