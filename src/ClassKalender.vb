@@ -549,7 +549,6 @@ Public Class ClassKalender
         Dim recTemp As New RectangleF
         Dim Tag As Integer = 1
         Dim NachbarschaftFarbe As Boolean = False
-        Dim size As Single
         BoxZeilen = Math.Floor(31 / Spalten)
         If Spalten > 15 And Spalten < 31 Then BoxZeilen = 2
         If Spalten = 7 Then BoxZeilen = BoxZeilen + 1
@@ -559,7 +558,6 @@ Public Class ClassKalender
         ' quotient rounds up, the remainder is negative and no row is added.
         If Math.IEEERemainder(31, Spalten) > 0 Then BoxZeilen = BoxZeilen + 1
 
-        size = gr.MeasureString("22", boxFont, 1000).Width
         ' Must run before the loop: it clears and refills prg.Feiertag and prg.Halbfeiertag for
         ' Jahr, which GetFeiertag and the red/black decision read.
         SetFeiertage(Jahr)
@@ -618,7 +616,6 @@ Public Class ClassKalender
         End If
 
 
-        Dim size1 As New RectangleF
         Do
             Feiertag = GetFeiertag(Jahr, Monat, Tag)               'Feiertag ermitteln
             'Kalender 
@@ -641,7 +638,7 @@ Public Class ClassKalender
             ' Only day and month come from the loop; the year comes from My.Settings.Jahr, not
             ' from Jahr. The selected date wins over an appointment, which wins over the
             ' alternating week colour.
-            If prg.DatumAktuell = New Date(Convert.ToInt32(My.Settings.Jahr), Monat, Tag) Then
+            If prg.DatumAktuell = New Date(My.Settings.Jahr, Monat, Tag) Then
                 gr.FillRectangle(New SolidBrush(Color.FromArgb(Transparenz, Color.Orange)), recTemp)
             ElseIf prg.IsTermin(Jahr, Monat, Tag) Then
                 gr.FillRectangle(New SolidBrush(Color.FromArgb(Transparenz, prg.TerminFarbe)), recTemp)
@@ -666,18 +663,14 @@ Public Class ClassKalender
             recTemp.X = recTemp.X + 4
             recTemp.Y = recTemp.Y + 1         'oben um 2 verkürzen für den 2.Rahmen
             recTemp.Height = recTemp.Height - 2
-            size1.X = recTemp.X
-            size1.Y = recTemp.Y
-            size1.Width = recTemp.Width
-            size1.Height = recTemp.Height
 
             ' VB evaluates And before Or, so the number is red for a named day whose Halbfeiertag
             ' flag is False, or for any Sunday. Neither operator short-circuits, so all three
             ' lookups always run.
             If Feiertag <> "" And prg.Halbfeiertag(Monat, Tag) = False Or GetWochentag(Jahr, Monat, Tag) = "So" Then
-                gr.DrawString(Tag, boxFont, Brushes.Red, size1, sf)
+                gr.DrawString(Tag, boxFont, Brushes.Red, recTemp, sf)
             Else
-                gr.DrawString(Tag, boxFont, Brushes.Black, size1, sf)
+                gr.DrawString(Tag, boxFont, Brushes.Black, recTemp, sf)
             End If
 
             x = x + cellWidth
@@ -723,13 +716,11 @@ Public Class ClassKalender
         Dim recTemp As New RectangleF
         Dim Tag As Integer = 1
         Dim NachbarschaftFarbe As Boolean = False
-        Dim size As Single
         BoxZeilen = Math.Floor(31 / Spalten)
         If Spalten > 15 And Spalten < 31 Then BoxZeilen = 2
         If Spalten = 7 Then BoxZeilen = BoxZeilen + 1
         If Math.IEEERemainder(31, Spalten) > 0 Then BoxZeilen = BoxZeilen + 1
 
-        size = gr.MeasureString("22", boxFont, 1000).Width
         SetFeiertage(Jahr)
 
 
@@ -779,7 +770,6 @@ Public Class ClassKalender
         End If
 
 
-        Dim size1 As New RectangleF
         Do
             Feiertag = GetFeiertag(Jahr, Monat, Tag)               'Feiertag ermitteln
             'Kalender 
@@ -815,15 +805,11 @@ Public Class ClassKalender
             sf.Alignment = StringAlignment.Center
             recTemp.Y = recTemp.Y + 1         'oben um 2 verkürzen für den 2.Rahmen
             recTemp.Height = recTemp.Height - 2
-            size1.X = recTemp.X
-            size1.Y = recTemp.Y
-            size1.Width = recTemp.Width
-            size1.Height = recTemp.Height
 
             If Feiertag <> "" And prg.Halbfeiertag(Monat, Tag) = False Or GetWochentag(Jahr, Monat, Tag) = "So" Then
-                gr.DrawString(Tag, boxFont, Brushes.Red, size1, sf)
+                gr.DrawString(Tag, boxFont, Brushes.Red, recTemp, sf)
             Else
-                gr.DrawString(Tag, boxFont, Brushes.Black, size1, sf)
+                gr.DrawString(Tag, boxFont, Brushes.Black, recTemp, sf)
             End If
 
             x = x + cellWidth
@@ -861,14 +847,13 @@ Public Class ClassKalender
         Dim dow As Integer
         Dim offs As Integer
         Dim doa As Integer
-        Dim Dummy As String = ""
         Dim osterdatum As DateTime
 
         ' EasterDate 
         ' Ostersonntag 
 
         osterdatum = GetEasterDate(jahr)
-        Dim purimDatum As Date
+        Dim feiertagDatum As Date
 
         'Alle Feiertage zurücksetzen
         For i As Integer = 1 To 12
@@ -908,16 +893,16 @@ Public Class ClassKalender
             ' (DayOfWeek + 6) Mod 7 makes Monday 0 and Sunday 6. If 1 May is a Monday, dow 0 and
             ' offs 14 give 14 May, the second Sunday. If 1 May is a Sunday, offs 8 gives 8 May.
             offs = 14 - dow
-            purimDatum = New Date(jahr, 5, offs)
+            feiertagDatum = New Date(jahr, 5, offs)
 
 
             ' Der Muttertag kann mit dem Pfingstsonntag kollidieren
-            If purimDatum = osterdatum.AddDays(49) Then purimDatum = purimDatum.AddDays(-7)
+            If feiertagDatum = osterdatum.AddDays(49) Then feiertagDatum = feiertagDatum.AddDays(-7)
 
-            prg.Feiertag(purimDatum.Month, purimDatum.Day) = "Muttertag"
+            prg.Feiertag(feiertagDatum.Month, feiertagDatum.Day) = "Muttertag"
             ' Muttertag is named only when its setting is on, and it is always marked
             ' Halbfeiertag.
-            prg.Halbfeiertag(purimDatum.Month, purimDatum.Day) = True
+            prg.Halbfeiertag(feiertagDatum.Month, feiertagDatum.Day) = True
         End If
 
         prg.Feiertag(osterdatum.AddDays(60).Month, osterdatum.AddDays(60).Day) = "Fronleichnam"
@@ -927,14 +912,14 @@ Public Class ClassKalender
         Dim advent As DateTime
         '1. Advent -Datum ermitteln
 
-        purimDatum = New Date(jahr, 12, 25)
-        doa = purimDatum.DayOfWeek
+        feiertagDatum = New Date(jahr, 12, 25)
+        doa = feiertagDatum.DayOfWeek
         doa = (doa + 6) Mod 7          'S0 -> 6, Mo->0, Di->1, Mi->2, Do->3
         offs = 0 - doa - 1
         ' Example: 25 Dec on a Wednesday gives doa 2 and offs −3, so the 4th Advent is Sunday 22
         ' Dec and the 1st Advent is 1 Dec. When 25 Dec is a Sunday, offs is −7 and the 4th Advent
         ' is 18 Dec.
-        advent = purimDatum.AddDays(offs - 21)
+        advent = feiertagDatum.AddDays(offs - 21)
 
 
 
@@ -1154,7 +1139,7 @@ Public Class ClassKalender
         ' year; e.g. 30 Dec 2024 is KW 1 2025.
         If dateOfInterest >= nextYear Then Return New CalendarWeek(1, year + 1)
 
-        If dateOfInterest >= thisYear Then Return New CalendarWeek(CInt(dateOfInterest.Subtract(thisYear).Days \ 7) + 1, year)
+        If dateOfInterest >= thisYear Then Return New CalendarWeek(dateOfInterest.Subtract(thisYear).Days \ 7 + 1, year)
 
         ' Early-January days before this year's week-1 Monday belong to the last week of the
         ' previous year; e.g. 1 Jan 2021 is KW 53 2020.
