@@ -29,11 +29,10 @@ Public Class FormTerminanzeige
     End Sub
 
     Private Sub FormTerminanzeige_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim Hoehe As Single
         Dim gesHoehe As Single
         Dim count As Integer
         Dim Anzeige As String
-        Dim Datum As New Date(Today.Ticks)
+        Dim Datum As Date = Today
 
         ' These checks keep the window inside the screen's working area. The right and bottom
         ' edges are corrected first, so a window larger than the screen still ends up with its
@@ -70,9 +69,6 @@ Public Class FormTerminanzeige
         count = 0
         For Each T As ClassTermin In Termine
             count += 1
-            Hoehe = 1
-            Hoehe += 60
-            Hoehe += 20
             ' A time of day of exactly 00:00 counts as all-day, so no time is shown. Left(..., 5)
             ' turns 09:30:00 into "09:30".
             If T.Datum.TimeOfDay.TotalMinutes > 0 Then
@@ -81,9 +77,9 @@ Public Class FormTerminanzeige
                 Anzeige = T.Titel
             End If
 
-            ' For types 0 and 2, the year difference is appended when it is positive. A Datum year
-            ' of 2024 with a DatumEnde year of 1990 shows "(34)".
-            If (T.TerminArt = 0 Or T.TerminArt = 2) And _
+            ' For birthdays and anniversaries, the year difference is appended when it is positive.
+            ' A Datum year of 2024 with a DatumEnde year of 1990 shows "(34)".
+            If (T.TerminArt = TerminArtenEnum.geburtstag Or T.TerminArt = TerminArtenEnum.jahrestag) And _
                     T.Datum.Year - T.DatumEnde.Year > 0 Then
                 Anzeige = Anzeige & " (" & T.Datum.Year - T.DatumEnde.Year & ")"
             End If
@@ -157,9 +153,9 @@ Public Class FormTerminanzeige
                 e.Graphics.TextRenderingHint = TextRenderingHint.ClearTypeGridFit
 
                 Position = 1
-                ' Types below 3 compare only the year, month and day of Datum, so the time of day
+                ' Yearly kinds compare only the year, month and day of Datum, so the time of day
                 ' does not affect the Heute/Morgen/past/future choice.
-                If Termin.TerminArt < 3 Then
+                If Termin.TerminArt < TerminArtenEnum.termin Then
                     If New DateTime(Termin.Datum.Year, Termin.Datum.Month, Termin.Datum.Day) = Today.Date Then
                         e.Graphics.DrawString("Heute", My.Settings.FontTermin, _
                                             Brushes.DarkRed, Position, Hoehe)
@@ -181,7 +177,7 @@ Public Class FormTerminanzeige
                         Position += posT
                     End If
 
-                ElseIf Termin.TerminArt = 4 Then
+                ElseIf Termin.TerminArt = TerminArtenEnum.aufgabe Then
                     e.Graphics.DrawString("Aufgabe:", _
                                             My.Settings.FontTermin, Brushes.DarkGreen, _
                                                 Position, Hoehe)
@@ -189,7 +185,7 @@ Public Class FormTerminanzeige
                     Position += posT
                     Position += posW
 
-                ElseIf (Termin.TerminArt = 3 And Termin.Wiederholung = 4) Then
+                ElseIf (Termin.TerminArt = TerminArtenEnum.termin And Termin.Wiederholung = 4) Then
                     If Termin.Datum.Date = Today.Date Then
                         e.Graphics.DrawString(Termin.Datum.Day & "." & Termin.Datum.Month & _
                                               " - " & Termin.DatumEnde.Day & "." & Termin.DatumEnde.Month, _
@@ -216,7 +212,7 @@ Public Class FormTerminanzeige
                         Position += posT
                     End If
 
-                ElseIf Termin.TerminArt = 3 Then
+                ElseIf Termin.TerminArt = TerminArtenEnum.termin Then
                     If Termin.Datum.Date = Today.Date Then
                         e.Graphics.DrawString("Heute", _
                         My.Settings.FontTermin, Brushes.DarkRed, _
@@ -240,9 +236,9 @@ Public Class FormTerminanzeige
                     End If
                 End If
 
-                ' For types below 3, Datum already holds the year the entry falls in, so the
+                ' For yearly kinds, Datum already holds the year the entry falls in, so the
                 ' weekday is taken for that date.
-                If Termin.TerminArt < 3 Then
+                If Termin.TerminArt < TerminArtenEnum.termin Then
                     If New DateTime(Termin.Datum.Year, _
                                     Termin.Datum.Month, _
                                     Termin.Datum.Day) < Today Then
@@ -263,7 +259,7 @@ Public Class FormTerminanzeige
                         Position += posW
                     End If
 
-                ElseIf Termin.TerminArt = 4 Then
+                ElseIf Termin.TerminArt = TerminArtenEnum.aufgabe Then
 
                 ElseIf Termin.Datum.Date < Today.Date Then
                     e.Graphics.DrawString(Strings.Left(Wochentage(Termin.Datum.Date.DayOfWeek + 1), 2), _
@@ -282,7 +278,7 @@ Public Class FormTerminanzeige
                 Else
                     s = Termin.Titel
                 End If
-                If (Termin.TerminArt = 0 Or Termin.TerminArt = 2) And _
+                If (Termin.TerminArt = TerminArtenEnum.geburtstag Or Termin.TerminArt = TerminArtenEnum.jahrestag) And _
                     Termin.Datum.Year - Termin.DatumEnde.Year > 0 Then
                     s &= " (" & Termin.Datum.Year - Termin.DatumEnde.Year & ")"
                 End If
