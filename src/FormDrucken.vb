@@ -46,7 +46,6 @@ Public Class FormDrucken
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             PrintDocument1.PrinterSettings.Copies = NumericUpDownSeitenanzahl.Value
             PrintDocument1.DefaultPageSettings.Landscape = False
-            PrintDocument1.DefaultPageSettings.Landscape = False
             PrintDocument1.Print()
         End If
     End Sub
@@ -149,7 +148,7 @@ Public Class FormDrucken
                             ' The age is the year difference from DatumEnde, shown only when
                             ' positive. Example: DatumEnde in 1980, printed in 2024, gives "(44)".
                             If (termin.TerminArt = TerminArtenEnum.geburtstag Or termin.TerminArt = TerminArtenEnum.jahrestag) And (druckDatum.Year - termin.DatumEnde.Year) > 0 Then
-                                message = message + " (" + CStr((druckDatum.Year - termin.DatumEnde.Year)) + ")"
+                                message = message + " (" + CStr(druckDatum.Year - termin.DatumEnde.Year) + ")"
                             End If
                             myHoehe += e.Graphics.MeasureString(message, New Font("Times New Roman", 8, FontStyle.Bold), New SizeF(myCells.Width - 10.0F, 50.0F)).Height
                             If termin.Text <> "" Then
@@ -211,7 +210,7 @@ Public Class FormDrucken
                                 message = Strings.Left(termin.Datum.TimeOfDay.ToString, 5) + ": " + message
                             End If
                             If (termin.TerminArt = TerminArtenEnum.geburtstag Or termin.TerminArt = TerminArtenEnum.jahrestag) And (druckDatum.Year - termin.DatumEnde.Year) > 0 Then
-                                message = message + " (" + CStr((druckDatum.Year - termin.DatumEnde.Year)) + ")"
+                                message = message + " (" + CStr(druckDatum.Year - termin.DatumEnde.Year) + ")"
                             End If
                             e.Graphics.DrawString(message, New Font("Times New Roman", 8, FontStyle.Bold), Brushes.Black, myCells)
                             myCells.Y = myCells.Y + e.Graphics.MeasureString(message, New Font("Times New Roman", 8, FontStyle.Bold), New SizeF(myCells.Width, 50.0F)).Height
@@ -328,7 +327,7 @@ Public Class FormDrucken
                                 End If
                                 message = termin.Titel
                                 If (termin.TerminArt = TerminArtenEnum.geburtstag Or termin.TerminArt = TerminArtenEnum.jahrestag) And (druckDatum.Year - termin.DatumEnde.Year) > 0 Then
-                                    message = message + " (" + CStr((druckDatum.Year - termin.DatumEnde.Year)) + ")"
+                                    message = message + " (" + CStr(druckDatum.Year - termin.DatumEnde.Year) + ")"
                                 End If
                                 e.Graphics.DrawString(message, New Font("Times New Roman", 10), Brushes.Black, New RectangleF(x, y, 142.0F, 50.0F))
                                 y += e.Graphics.MeasureString(message, New Font("Times New Roman", 10), New SizeF(142.0F, 50.0F)).Height
@@ -399,7 +398,7 @@ Public Class FormDrucken
         End If
     End Sub
 
-    Private Sub NumericUpDownAnzahlMonate_ValueChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDownAnzahlMonate.ValueChanged
+    Private Sub NumericUpDownAnzahlMonate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDownAnzahlMonate.ValueChanged
         My.Settings.DruckenAnzahlMonate = NumericUpDownAnzahlMonate.Value
     End Sub
 End Class
