@@ -51,7 +51,7 @@ Public Class FormMain
         Next
     End Sub
 
-    Private Sub PictureBoxKalender_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBoxKalender.Resize, NumericUpDownJahr.ValueChanged
+    Private Sub KalenderNeuZeichnen(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBoxKalender.Resize, NumericUpDownJahr.ValueChanged
         PictureBoxKalender.Invalidate()
     End Sub
 
