@@ -28,8 +28,8 @@ Public Class DruckenTests
     'Erste Spalte und Zeile mit Druck
     Private Shared Function Anfang(ByVal Seite As Bitmap) As Point
         Dim Links As Integer = Seite.Width, Oben As Integer = Seite.Height
-        For x As Integer = 0 To Seite.Width - 1 Step 1
-            For y As Integer = 0 To Seite.Height - 1 Step 1
+        For x As Integer = 0 To Seite.Width - 1
+            For y As Integer = 0 To Seite.Height - 1
                 If Seite.GetPixel(x, y).GetBrightness() < 0.5 Then
                     Links = Math.Min(Links, x)
                     Oben = Math.Min(Oben, y)
