@@ -65,11 +65,13 @@ Public Class FormOptionen
 
   Private Sub ButtonReset_Click(sender As System.Object, e As System.EventArgs) Handles ButtonReset.Click
     If MsgBox("Wollen Sie wirklich alle Einstellungen zurücksetzen?", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
-      ' The data file path is kept across the reset. Reset would otherwise replace it with its
-      ' default.
+      ' The data file path and the data file in use are kept across the reset. Reset would
+      ' otherwise replace them with their defaults.
       Dim sFilename As String = My.Settings.Filename
+      Dim sFileAktuell As String = My.Settings.FileAktuell
       My.Settings.Reset()
       My.Settings.Filename = sFilename
+      My.Settings.FileAktuell = sFileAktuell
       ' Saved at once, since the dialog closes without going through OK.
       My.Settings.Save()
       Close()

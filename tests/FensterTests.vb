@@ -63,6 +63,11 @@ Public Class FensterTests
             Assert.Equal(Datei, Einstellungen.Default.FileAktuell)
             Assert.Equal("Anna", prg.Termine.Single().Titel)
             prg.Termine.Add(New ClassTermin With {.Titel = "Arzt", .TerminArt = TerminArtenEnum.termin, .Datum = Today})
+            'Nach "Alle Einstellungen zurücksetzen" bleibt die offene Datei die, in die geschrieben wird.
+            Using Optionen As New FormOptionen
+                Optionen.Show()
+                Bestaetigt(AddressOf Optionen.ButtonReset.PerformClick)
+            End Using
             F.Close()
         End Using
         prg.Load(Datei)
@@ -185,3 +190,22 @@ Public Class FensterTests
         Assert.True(Gleich(Geburtstag, Terminanzeige_Bild()))
     End Sub
 End Class
+
+Friend Module Bestaetigen
+    'Führt Aktion aus und bestätigt das Fenster, das sie öffnet (Druckdialog, Rückfrage), mit seiner OK-Taste.
+    Sub Bestaetigt(ByVal Aktion As Action)
+        Dim Bestätigen As New Timer With {.Interval = 200}
+        AddHandler Bestätigen.Tick, Sub()
+                                        For Each F As Form In Application.OpenForms
+                                            If F.AcceptButton IsNot Nothing Then
+                                                Bestätigen.Stop()
+                                                F.AcceptButton.PerformClick()
+                                                Exit For
+                                            End If
+                                        Next
+                                    End Sub
+        Bestätigen.Start()
+        Aktion()
+        Bestätigen.Dispose()
+    End Sub
+End Module
