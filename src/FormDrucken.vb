@@ -399,6 +399,7 @@ Public Class FormDrucken
     End Sub
 
     Private Sub NumericUpDownAnzahlMonate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDownAnzahlMonate.ValueChanged
-        My.Settings.DruckenAnzahlMonate = NumericUpDownAnzahlMonate.Value
+        ' Stored only once the form stands, as the designer's Minimum and Value raise this with 1 before Load.
+        If IsHandleCreated Then My.Settings.DruckenAnzahlMonate = NumericUpDownAnzahlMonate.Value
     End Sub
 End Class

@@ -92,24 +92,16 @@ Public Class DruckenTests
     <Fact>
     Public Sub Drucken_gibt_die_Anzahl_der_Kopien_an_den_Drucker()
         Einstellungen.Default.DruckenKalender = False
+        Einstellungen.Default.DruckenAnzahlMonate = 3
         Using Drucken As New FormDrucken
             Drucken.Show()
+            'Die gespeicherte Zahl der Monate steht im Dialog, eine neue wird gespeichert.
+            Assert.Equal(3D, Drucken.NumericUpDownAnzahlMonate.Value)
+            Drucken.NumericUpDownAnzahlMonate.Value = 2
+            Assert.Equal(2, Einstellungen.Default.DruckenAnzahlMonate)
             Drucken.NumericUpDownSeitenanzahl.Value = 3
             Drucken.PrintDocument1.PrintController = New PreviewPrintController
-            'Der Druckdialog wird mit seiner OK-Taste bestätigt, sobald er offen ist.
-            Dim Bestätigen As New Timer With {.Interval = 200}
-            AddHandler Bestätigen.Tick, Sub()
-                                            For Each F As Form In Application.OpenForms
-                                                If F.AcceptButton IsNot Nothing And F IsNot Drucken Then
-                                                    Bestätigen.Stop()
-                                                    F.AcceptButton.PerformClick()
-                                                    Exit For
-                                                End If
-                                            Next
-                                        End Sub
-            Bestätigen.Start()
-            Drucken.ButtonDrucken.PerformClick()
-            Bestätigen.Dispose()
+            Bestaetigt(AddressOf Drucken.ButtonDrucken.PerformClick)
             Assert.Equal(3, Drucken.PrintDocument1.PrinterSettings.Copies)
         End Using
     End Sub
